@@ -193,7 +193,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlhdnMode() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnMode = hidden
+        MyBase.hdnMode = hidden
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnMode"
         Return hidden
@@ -202,7 +202,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlScriptManager1() As ScriptManager
         Dim manager As New ScriptManager()
-        ScriptManager1 = manager
+        MyBase.ScriptManager1 = manager
         manager.ID = "ScriptManager1"
         Return manager
     End Function
@@ -216,7 +216,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControldivLoadMessage() As UpdateProgress
         Dim progress As New UpdateProgress()
-        divLoadMessage = progress
+        MyBase.divLoadMessage = progress
         progress.ProgressTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControlLoadMessageTemplate))
         progress.ID = "divLoadMessage"
         Return progress
@@ -225,7 +225,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlSpan5() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
-        Span5 = span
+        MyBase.Span5 = span
         span.TemplateControl = CType(Me, TemplateControl)
         span.ID = "Span5"
         CType(span, IAttributeAccessor).SetAttribute("class", "")
@@ -238,7 +238,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlchkList() As CheckBox
         Dim check As New CheckBox()
-        chkList = check
+        MyBase.chkList = check
         check.TemplateControl = CType(Me, TemplateControl)
         check.ApplyStyleSheetSkin(CType(Me, Page))
         check.ID = "chkList"
@@ -250,7 +250,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlchkGraph() As CheckBox
         Dim check As New CheckBox()
-        chkGraph = check
+        MyBase.chkGraph = check
         check.TemplateControl = CType(Me, TemplateControl)
         check.ApplyStyleSheetSkin(CType(Me, Page))
         check.ID = "chkGraph"
@@ -262,7 +262,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlSpan1() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
-        Span1 = span
+        MyBase.Span1 = span
         span.TemplateControl = CType(Me, TemplateControl)
         span.ID = "Span1"
         CType(span, IAttributeAccessor).SetAttribute("style", "cursor: default;")
@@ -274,7 +274,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlddlFormName() As DropDownList
         Dim list As New DropDownList()
-        ddlFormName = list
+        MyBase.ddlFormName = list
         list.TemplateControl = CType(Me, TemplateControl)
         list.ApplyStyleSheetSkin(CType(Me, Page))
         list.ID = "ddlFormName"
@@ -285,7 +285,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlSpan2() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
-        Span2 = span
+        MyBase.Span2 = span
         span.TemplateControl = CType(Me, TemplateControl)
         span.ID = "Span2"
         CType(span, IAttributeAccessor).SetAttribute("style", "cursor: default;")
@@ -297,7 +297,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlddlGroup() As DropDownList
         Dim list As New DropDownList()
-        ddlGroup = list
+        MyBase.ddlGroup = list
         list.TemplateControl = CType(Me, TemplateControl)
         list.ApplyStyleSheetSkin(CType(Me, Page))
         list.ID = "ddlGroup"
@@ -308,7 +308,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlhdnType() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnType = hidden
+        MyBase.hdnType = hidden
         hidden.TemplateControl = CType(Me, TemplateControl)
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnType"
@@ -318,7 +318,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlhdnGroup() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnGroup = hidden
+        MyBase.hdnGroup = hidden
         hidden.TemplateControl = CType(Me, TemplateControl)
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnGroup"
@@ -328,7 +328,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlhdnForm() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
-        hdnForm = hidden
+        MyBase.hdnForm = hidden
         hidden.TemplateControl = CType(Me, TemplateControl)
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnForm"
@@ -338,7 +338,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControldivViewVisitDates() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
-        divViewVisitDates = div
+        MyBase.divViewVisitDates = div
         div.TemplateControl = CType(Me, TemplateControl)
         div.ID = "divViewVisitDates"
         CType(div, IAttributeAccessor).SetAttribute("class", "LGShadow LGBorder")
@@ -351,7 +351,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlbtnClose() As Button
         Dim button As New Button()
-        btnClose = button
+        MyBase.btnClose = button
         button.TemplateControl = CType(Me, TemplateControl)
         button.ApplyStyleSheetSkin(CType(Me, Page))
         button.ID = "btnClose"
@@ -366,7 +366,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlSpan8() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
-        Span8 = span
+        MyBase.Span8 = span
         span.TemplateControl = CType(Me, TemplateControl)
         span.ID = "Span8"
         CType(span, IAttributeAccessor).SetAttribute("class", "UserName")
@@ -379,7 +379,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlbtnLoadIngredients() As Button
         Dim button As New Button()
-        btnLoadIngredients = button
+        MyBase.btnLoadIngredients = button
         button.TemplateControl = CType(Me, TemplateControl)
         button.ApplyStyleSheetSkin(CType(Me, Page))
         button.ID = "btnLoadIngredients"
@@ -452,7 +452,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlUpdatePanel1() As UpdatePanel
         Dim panel As New UpdatePanel()
-        UpdatePanel1 = panel
+        MyBase.UpdatePanel1 = panel
         panel.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControlUpdatePanelContent))
         panel.ID = "UpdatePanel1"
         Return panel
@@ -461,7 +461,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     <DebuggerNonUserCode()>
     Private Function __BuildControlform1() As HtmlForm
         Dim form As New HtmlForm()
-        form1 = form
+        MyBase.form1 = form
         form.ID = "form1"
         Dim modeHidden As HtmlInputHidden
         Dim manager As ScriptManager
