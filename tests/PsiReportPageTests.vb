@@ -13,6 +13,8 @@ Imports Xunit
 Public Class PsiReportPageTests
     Private ReadOnly _url As String = Environment.GetEnvironmentVariable("PSI_URL")
     Private ReadOnly _site As String = Environment.GetEnvironmentVariable("PSI_SITE")
+    Private ReadOnly _connectionString As String = XDocument.Load(Path.Combine(_site, "web.config"))...<connectionStrings>.<add>.
+        First(Function(a) a.@name = "DBConnection").@connectionString
 
     <Fact>
     Public Sub PageOpensWithTitleFilterBarAndYearsNewestFirst()
@@ -126,8 +128,7 @@ Public Class PsiReportPageTests
     End Function
 
     Private Function Connect() As MySqlConnection
-        Dim config As XDocument = XDocument.Load(Path.Combine(_site, "web.config"))
-        Dim con As New MySqlConnection(config...<connectionStrings>.<add>.First(Function(a) a.@name = "DBConnection").@connectionString)
+        Dim con As New MySqlConnection(_connectionString)
         con.Open()
         Return con
     End Function
