@@ -11,9 +11,13 @@ FASTCGI_PORT=${FASTCGI_PORT:-9000}
 RUN=${TMPDIR:-/tmp}/psi-report
 URL=http://127.0.0.1:$PORT/PF/PFDeptWiseYearlyPsiReport.aspx
 
-stop() {
-    [ -f "$RUN/nginx.pid" ] && kill "$(cat "$RUN/nginx.pid")" 2>/dev/null || true
+stop_site() {
+    [ -f "$RUN/nginx.pid" ] && kill "$(cat "$RUN/nginx.pid")" 2>/dev/null && sleep 1 || true
     [ -f "$RUN/fastcgi.pid" ] && kill "$(cat "$RUN/fastcgi.pid")" 2>/dev/null || true
+}
+
+stop() {
+    stop_site
     mysqladmin ping --silent >/dev/null 2>&1 && mysqladmin shutdown || true
 }
 
@@ -28,7 +32,7 @@ start() {
     mysql -e "CREATE DATABASE IF NOT EXISTS psi; CREATE USER IF NOT EXISTS 'psi'@'localhost' IDENTIFIED BY 'psi'; GRANT ALL ON psi.* TO 'psi'@'localhost';"
     mysql psi < src/App_Data/schema.sql
 
-    [ -f "$RUN/fastcgi.pid" ] && kill "$(cat "$RUN/fastcgi.pid")" 2>/dev/null || true
+    stop_site
     fastcgi-mono-server4 /applications=/:"$ROOT/src/" /socket=tcp:127.0.0.1:$FASTCGI_PORT > "$RUN/fastcgi.log" 2>&1 &
     echo $! > "$RUN/fastcgi.pid"
 
@@ -52,7 +56,6 @@ http {
     }
 }
 CONF
-    [ -f "$RUN/nginx.pid" ] && kill "$(cat "$RUN/nginx.pid")" 2>/dev/null && sleep 1 || true
     nginx -c "$RUN/nginx.conf" -p "$RUN"
     for i in $(seq 60); do
         curl -sf -o /dev/null "$URL" && break
