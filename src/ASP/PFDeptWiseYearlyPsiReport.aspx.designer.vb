@@ -226,7 +226,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlSpan5() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
         MyBase.Span5 = span
-        span.TemplateControl = CType(Me, TemplateControl)
+        span.TemplateControl = Me
         span.ID = "Span5"
         CType(span, IAttributeAccessor).SetAttribute("class", "")
         CType(span, IAttributeAccessor).SetAttribute("style", "cursor: default; " & vbCrLf & "                                        padding-right: 25px")
@@ -239,8 +239,8 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlchkList() As CheckBox
         Dim check As New CheckBox()
         MyBase.chkList = check
-        check.TemplateControl = CType(Me, TemplateControl)
-        check.ApplyStyleSheetSkin(CType(Me, Page))
+        check.TemplateControl = Me
+        check.ApplyStyleSheetSkin(Me)
         check.ID = "chkList"
         CType(check, IAttributeAccessor).SetAttribute("style", "cursor: default; " & vbCrLf & "                                        border-radius: 20px; ")
         check.Text = "  List View"
@@ -251,8 +251,8 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlchkGraph() As CheckBox
         Dim check As New CheckBox()
         MyBase.chkGraph = check
-        check.TemplateControl = CType(Me, TemplateControl)
-        check.ApplyStyleSheetSkin(CType(Me, Page))
+        check.TemplateControl = Me
+        check.ApplyStyleSheetSkin(Me)
         check.ID = "chkGraph"
         CType(check, IAttributeAccessor).SetAttribute("style", "cursor: default; " & vbCrLf & "                                        border-radius: 20px;")
         check.Text = "  Graphical View"
@@ -263,7 +263,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlSpan1() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
         MyBase.Span1 = span
-        span.TemplateControl = CType(Me, TemplateControl)
+        span.TemplateControl = Me
         span.ID = "Span1"
         CType(span, IAttributeAccessor).SetAttribute("style", "cursor: default;")
         Dim parser As IParserAccessor = span
@@ -275,8 +275,8 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlddlFormName() As DropDownList
         Dim list As New DropDownList()
         MyBase.ddlFormName = list
-        list.TemplateControl = CType(Me, TemplateControl)
-        list.ApplyStyleSheetSkin(CType(Me, Page))
+        list.TemplateControl = Me
+        list.ApplyStyleSheetSkin(Me)
         list.ID = "ddlFormName"
         CType(list, IAttributeAccessor).SetAttribute("Style", "width: 100%")
         Return list
@@ -286,7 +286,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlSpan2() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
         MyBase.Span2 = span
-        span.TemplateControl = CType(Me, TemplateControl)
+        span.TemplateControl = Me
         span.ID = "Span2"
         CType(span, IAttributeAccessor).SetAttribute("style", "cursor: default;")
         Dim parser As IParserAccessor = span
@@ -298,8 +298,8 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlddlGroup() As DropDownList
         Dim list As New DropDownList()
         MyBase.ddlGroup = list
-        list.TemplateControl = CType(Me, TemplateControl)
-        list.ApplyStyleSheetSkin(CType(Me, Page))
+        list.TemplateControl = Me
+        list.ApplyStyleSheetSkin(Me)
         list.ID = "ddlGroup"
         CType(list, IAttributeAccessor).SetAttribute("Style", "width: 100%")
         Return list
@@ -309,7 +309,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlhdnType() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
         MyBase.hdnType = hidden
-        hidden.TemplateControl = CType(Me, TemplateControl)
+        hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnType"
         Return hidden
@@ -319,7 +319,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlhdnGroup() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
         MyBase.hdnGroup = hidden
-        hidden.TemplateControl = CType(Me, TemplateControl)
+        hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnGroup"
         Return hidden
@@ -329,7 +329,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlhdnForm() As HtmlInputHidden
         Dim hidden As New HtmlInputHidden()
         MyBase.hdnForm = hidden
-        hidden.TemplateControl = CType(Me, TemplateControl)
+        hidden.TemplateControl = Me
         CType(hidden, IAttributeAccessor).SetAttribute("type", "hidden")
         hidden.ID = "hdnForm"
         Return hidden
@@ -339,7 +339,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControldivViewVisitDates() As HtmlGenericControl
         Dim div As New HtmlGenericControl("div")
         MyBase.divViewVisitDates = div
-        div.TemplateControl = CType(Me, TemplateControl)
+        div.TemplateControl = Me
         div.ID = "divViewVisitDates"
         CType(div, IAttributeAccessor).SetAttribute("class", "LGShadow LGBorder")
         CType(div, IAttributeAccessor).SetAttribute("style", "overflow-y: scroll;" & vbCrLf & "                            width: 118px; margin-left: 135px; margin-top: -10px; height: 168px;")
@@ -352,8 +352,8 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlbtnClose() As Button
         Dim button As New Button()
         MyBase.btnClose = button
-        button.TemplateControl = CType(Me, TemplateControl)
-        button.ApplyStyleSheetSkin(CType(Me, Page))
+        button.TemplateControl = Me
+        button.ApplyStyleSheetSkin(Me)
         button.ID = "btnClose"
         button.AccessKey = "o"
         CType(button, IAttributeAccessor).SetAttribute("Style", "width: 100px; height:30px; top: 0px; left: 6px; float:right;")
@@ -367,7 +367,7 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlSpan8() As HtmlGenericControl
         Dim span As New HtmlGenericControl("span")
         MyBase.Span8 = span
-        span.TemplateControl = CType(Me, TemplateControl)
+        span.TemplateControl = Me
         span.ID = "Span8"
         CType(span, IAttributeAccessor).SetAttribute("class", "UserName")
         CType(span, IAttributeAccessor).SetAttribute("style", "cursor: default; float:right;" & vbCrLf & "                                     ")
@@ -380,8 +380,8 @@ Public Class pf_pfdeptwiseyearlypsireport_aspx
     Private Function __BuildControlbtnLoadIngredients() As Button
         Dim button As New Button()
         MyBase.btnLoadIngredients = button
-        button.TemplateControl = CType(Me, TemplateControl)
-        button.ApplyStyleSheetSkin(CType(Me, Page))
+        button.TemplateControl = Me
+        button.ApplyStyleSheetSkin(Me)
         button.ID = "btnLoadIngredients"
         button.CssClass = "NewButton"
         CType(button, IAttributeAccessor).SetAttribute("Style", "width: 100px;" & vbCrLf & "                            display: none;")
