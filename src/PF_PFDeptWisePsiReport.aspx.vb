@@ -20,7 +20,7 @@ Partial Class PF_PFDeptWisePsiReport
         If IsPostBack = False Then
             loadGroups()
             loadFormName()
-            LoadPreviousVisits()
+            LoadYears()
         End If
         Dim objGen As New GenFunction
     End Sub
@@ -35,8 +35,8 @@ Partial Class PF_PFDeptWisePsiReport
     Private Function loadFormName() As Boolean
         Try
             ''LOAD FORM NAMES
-            Dim fiter As String = "A.FBC_STATUS='Y'"
-            _dt = _fbFormBLL.GetFBFormNames(fiter)
+            Dim filter As String = "A.FBC_STATUS='Y'"
+            _dt = _fbFormBLL.GetFBFormNames(filter)
             If _dt.Rows.Count > 0 Then
                 ddlFormName.DataSource = _dt
                 ddlFormName.DataTextField = "FBC_FORMNAME"
@@ -54,7 +54,7 @@ Partial Class PF_PFDeptWisePsiReport
             Return False
         End Try
     End Function
-    Private Sub LoadPreviousVisits()
+    Private Sub LoadYears()
         Dim objOPCBLL As New OpConsultBLL
         Dim objClsDB As New ClassDbFunctions
         Dim objCVitBLL As New VitalsBLL
