@@ -2,7 +2,7 @@
 # Builds and serves the Department Wise PSI report page: MariaDB, Debian's fastcgi-mono-server4 on src/, nginx in front.
 #   ./run.sh start   build, start (creating the database the first time) and print the page's address
 #   ./run.sh test    start, then run the tests against the started page
-#   ./run.sh stop    stop what start started
+#   ./run.sh stop    stop nginx, fastcgi-mono-server4 and MariaDB (also when start found MariaDB already running)
 set -e
 cd "$(dirname "$0")"
 ROOT=$PWD
